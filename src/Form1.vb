@@ -62,7 +62,7 @@ Public Last As Integer
       IP = jumpIP
 
   End While
-      If (stepwork = 130) Then
+      If (stepwork = 130) And (IS0 <> 0) Then
           CRLF()
           outt("Аварийный останов по защите!")
           CRLF()
@@ -167,7 +167,7 @@ Private Sub runButton_Click(ByVal sender As System.Object, ByVal e As System.Eve
                 outt(dec2hex(M(iii)))
                 If (iii = 3) Or (iii = 7) Or (iii = 11) Then outt(" ")
             Next
-            CRLF() : outt("R0=" & dec2hex(R0) & "  R1=" & dec2hex(R1) & "  IP=" & IP)
+            CRLF() : outt("R0=" & dec2hex(R0) & "  R1=" & dec2hex(R1) & "  IP=" & dec2hex(IP))
         End If
     End If
 End Sub
