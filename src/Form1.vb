@@ -172,7 +172,7 @@ Private Sub runButton_Click(ByVal sender As System.Object, ByVal e As System.Eve
     End If
 End Sub
 
-Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearButton.Click
+Private Sub clearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clearButton.Click
     memBox.Text = ""
 End Sub
 
